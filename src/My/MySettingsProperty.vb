@@ -1,0 +1,16 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.TimeLeft.My.MySettings
+            Get
+                Return Global.TimeLeft.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
