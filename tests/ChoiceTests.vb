@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class ChoiceTests
   Inherits TimeLeftTest
 
@@ -21,7 +19,7 @@ Public Class ChoiceTests
     SaveStartup(FortyYearsAgo, "0")
     OpenMainForm()
     Form.birthDatePicker.Value = Today.AddYears(-20)
-    Assert.Equal(String.Format("#{0}/{1}/{2} 12:00:01 AM#", Today.Month, Today.Day, Today.Year - 20), GetSetting(App, "Startup", "BirthDate"))
+    Assert.Equal(Stored(Today.AddYears(-20)), GetSetting(App, "Startup", "BirthDate"))
     Pump(1.2)
     Assert.Equal(20.0, CDbl(Form.lblAgeYears.Text), 0.11)
 
@@ -60,13 +58,10 @@ Public Class ChoiceTests
   ''' </summary>
   <Fact>
   Public Sub GrowingPastTheTablesLastAgeGivesAMessageAndTheDefaultDate()
-    Dim dataFile As String = Path.GetTempFileName()
-    File.WriteAllText(dataFile, "0 0.01 0 80 0.01 0 84" & vbLf & (36525.00001 / 365.2421898148148).ToString("R") & " 0.5 0 1 0.5 0 1" & vbLf)
     SaveStartup(FortyYearsAgo, "0")
-    OpenMainForm(dataFile)
+    OpenMainForm("0 0.01 0 80 0.01 0 84", (36525.00001 / 365.2421898148148).ToString("R") & " 0.5 0 1 0.5 0 1")
     Form.birthDatePicker.Value = Form.birthDatePicker.MinDate
     Dim message As String = MessageFrom(Sub() Pump(2.5))
-    File.Delete(dataFile)
     Assert.StartsWith("TimeLeft: Error: You have grown too old.", message)
     Assert.Equal(#1/30/1952 12:00:01 AM#, Form.birthDatePicker.Value)
   End Sub

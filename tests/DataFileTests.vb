@@ -5,11 +5,8 @@ Public Class DataFileTests
 
   <Fact>
   Public Sub CommentsBlankLinesAndInlineCommentsAreSkipped()
-    Dim dataFile As String = Path.GetTempFileName()
-    File.WriteAllText(dataFile, Join({"# Age, then male and female death probability, survivors, life expectancy", "  " & vbTab & "# an indented comment", "", "0 0.01 0 80 0.008 0 84   # newborns", " " & vbTab, "100 0.5 0 2 0.4 0 3"}, vbLf))
     SaveStartup(Today.AddYears(-40), "0")
-    OpenMainForm(dataFile)
-    File.Delete(dataFile)
+    OpenMainForm("# Age, then male and female death probability, survivors, life expectancy", "  " & vbTab & "# an indented comment", "", "0 0.01 0 80 0.008 0 84   # newborns", " " & vbTab, "100 0.5 0 2 0.4 0 3")
     Dim age As Double = CDbl(Form.lblAgeYears.Text)
     Assert.Equal(80 - 0.78 * age, CDbl(Form.lblYearsLeft.Text), 0.11)
   End Sub

@@ -15,28 +15,41 @@ Public MustInherit Class TimeLeftTest
   Private ReadOnly savedSettings As String(,) = GetAllSettings(App, "Startup")
   Protected Form As frmTimeLeft
 
+  ''' <summary>
+  ''' A birth date as the program saves it.
+  ''' </summary>
+  Protected Shared Function Stored(ByVal birthDate As Date) As String
+    Return String.Format("#{0}/{1}/{2} 12:00:01 AM#", birthDate.Month, birthDate.Day, birthDate.Year)
+  End Function
+
   Protected Shared Sub SaveStartup(ByVal birthDate As Date, ByVal sex As String)
-    SaveSetting(App, "Startup", "BirthDate", String.Format("#{0}/{1}/{2} 12:00:01 AM#", birthDate.Month, birthDate.Day, birthDate.Year))
+    SaveSetting(App, "Startup", "BirthDate", Stored(birthDate))
     SaveSetting(App, "Startup", "Sex", sex)
   End Sub
 
   ''' <summary>
-  ''' Shows the program's main form, My.Forms.frmTimeLeft, reading the data file given or the
-  ''' shipped one beside TimeLeft.exe.
+  ''' Shows the program's main form, My.Forms.frmTimeLeft, reading a data file that holds the
+  ''' lines given, or else the shipped one beside TimeLeft.exe.
   ''' </summary>
-  Protected Sub OpenMainForm(Optional ByVal dataFile As String = Nothing)
+  Protected Sub OpenMainForm(ByVal ParamArray dataLines As String())
     Form = Global.TimeLeft.My.Forms.frmTimeLeft
-    If dataFile IsNot Nothing Then GetType(frmTimeLeft).GetField("dataFileName", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Form, dataFile)
+    Dim dataFile As String = Nothing
+    If dataLines.Length > 0 Then
+      dataFile = Path.GetTempFileName()
+      File.WriteAllText(dataFile, Join(dataLines, vbLf))
+      GetType(frmTimeLeft).GetField("dataFileName", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Form, dataFile)
+    End If
     Form.Show()
+    If dataFile IsNot Nothing Then File.Delete(dataFile)
     Application.DoEvents()
   End Sub
 
   ''' <summary>
-  ''' Lets the form's timer run for the given time.
+  ''' Lets the form's timer run for the given time, or until done.
   ''' </summary>
-  Protected Shared Sub Pump(ByVal seconds As Double)
+  Protected Shared Sub Pump(ByVal seconds As Double, Optional ByVal done As Func(Of Boolean) = Nothing)
     Dim until As Date = Now.AddSeconds(seconds)
-    Do While Now < until
+    Do Until Now > until OrElse (done IsNot Nothing AndAlso done())
       Application.DoEvents()
       Threading.Thread.Sleep(20)
     Loop
@@ -81,11 +94,7 @@ Public MustInherit Class TimeLeftTest
   Protected Shared Function RunTool(ByVal tool As String, ByVal arguments As String) As Byte()
     Using run As Process = Process.Start(New ProcessStartInfo(tool, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}), output As New MemoryStream
       Dim reading As Threading.Tasks.Task = run.StandardOutput.BaseStream.CopyToAsync(output)
-      Dim until As Date = Now.AddSeconds(20)
-      Do Until run.HasExited OrElse Now > until
-        Application.DoEvents()
-        Threading.Thread.Sleep(20)
-      Loop
+      Pump(20, Function() run.HasExited)
       If Not run.HasExited Then run.Kill()
       reading.Wait()
       Return output.ToArray()
