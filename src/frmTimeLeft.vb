@@ -140,12 +140,12 @@ Try
           If token.GetUpperBound(0) + 1 <> 7 Then Throw New Exception("Need exactly seven " & _
               "whitespace-separated numeric values" & LF & "(although some are unused) at line number " & CStr(dataFileLineCount) & " in file" & LF & "'" & dataFileName & "'.")
 
-          ' CDbl parses using the current culture's number format.
-          lifeExpect(dataLineCount).age = CDbl(token(0))
-          lifeExpect(dataLineCount).maleDeathProb = CDbl(token(1))
-          lifeExpect(dataLineCount).maleLifeExpect = CDbl(token(3))
-          lifeExpect(dataLineCount).femaleDeathProb = CDbl(token(4))
-          lifeExpect(dataLineCount).femaleLifeExpect = CDbl(token(6))
+          ' The file's numbers use a period for the decimal point, whatever the culture.
+          lifeExpect(dataLineCount).age = Double.Parse(token(0), Globalization.CultureInfo.InvariantCulture)
+          lifeExpect(dataLineCount).maleDeathProb = Double.Parse(token(1), Globalization.CultureInfo.InvariantCulture)
+          lifeExpect(dataLineCount).maleLifeExpect = Double.Parse(token(3), Globalization.CultureInfo.InvariantCulture)
+          lifeExpect(dataLineCount).femaleDeathProb = Double.Parse(token(4), Globalization.CultureInfo.InvariantCulture)
+          lifeExpect(dataLineCount).femaleLifeExpect = Double.Parse(token(6), Globalization.CultureInfo.InvariantCulture)
 
           ' Now check this new data line for proper ordering of ages. Though good velocity data
           ' would preclude it, if future tabular data decreases with age, the sorting would
@@ -188,7 +188,7 @@ Try
     Dim bDate As String, bTrueDate As DateTime
     bDate = GetSetting(ApplicationTitle, "Startup", "BirthDate", defaultBirthDate)
     Try
-      bTrueDate = CDate(bDate)
+      bTrueDate = Date.Parse(bDate, Globalization.CultureInfo.InvariantCulture)
       ' The value is assigned before validation. A date outside MinDate or MaxDate makes the
       ' picker throw, which also falls through to the default.
       birthDatePicker.Value = bTrueDate
@@ -196,7 +196,7 @@ Try
         Throw New Exception("The birth date is too long ago or is in the future.")
       End If
     Catch exc As Exception
-      birthDatePicker.Value = CDate(defaultBirthDate)
+      birthDatePicker.Value = Date.Parse(defaultBirthDate, Globalization.CultureInfo.InvariantCulture)
       MsgBox("An invalid birth date was found in the system registry." & LF & "The birth date has been set to a default date.  Error message:" & LF & exc.Message, MsgBoxStyle.Exclamation, Text & ": Error")
     End Try
 
@@ -230,7 +230,7 @@ Try
     ' This guard must come before getYearsLeft, which ends the program when no row is older than
     ' the age. Resetting the picker also saves the default date through ValueChanged.
     If ay >= maxAgeAllowed Then _
-        MsgBox("You have grown too old.  The birth date will" & LF & "be set to a default date.", MsgBoxStyle.Exclamation, Text & ": Error") : birthDatePicker.Value = CDate(defaultBirthDate) : Return
+        Timer1.Enabled = False : MsgBox("You have grown too old.  The birth date will" & LF & "be set to a default date.", MsgBoxStyle.Exclamation, Text & ": Error") : birthDatePicker.Value = Date.Parse(defaultBirthDate, Globalization.CultureInfo.InvariantCulture) : Timer1.Enabled = True : Return
     lblAgeYears.Text = Format((ay), " #,#0.0")
     getYearsLeft(ay, pd, yl)
     ' The "%" format multiplies by 100, so 0.0123 shows as "1.23%".
@@ -304,6 +304,7 @@ Try
     Dim AboutBox1 As New TimeLeftAboutBox
     Dim result As DialogResult
     result = AboutBox1.ShowDialog() ' Necessary to open another form here. Won't show unconditionally.
+    AboutBox1.Dispose()
   End Sub
 
   Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click, ExitToolStripMenuItem.Click

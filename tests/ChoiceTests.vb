@@ -29,15 +29,21 @@ Public Class ChoiceTests
     Assert.Same(Form.lstSex, Form.ActiveControl)
   End Sub
 
-  <Fact>
-  Public Sub SettingsSavedInOneRunAreReadAtTheNextStart()
-    SaveStartup(FortyYearsAgo, "0")
+  ''' <summary>
+  ''' The date is saved month first, and a culture that puts the day first must not swap them.
+  ''' </summary>
+  <Theory>
+  <InlineData("en-US")>
+  <InlineData("en-GB")>
+  Public Sub SettingsSavedInOneRunAreReadAtTheNextStart(ByVal culture As String)
+    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
+    SaveStartup(#1/2/1980#, "0")
     OpenMainForm()
-    Form.birthDatePicker.Value = Today.AddYears(-30)
+    Form.birthDatePicker.Value = #3/5/1990#
     Form.lstSex.SelectedIndex = 1
     Form.Close()
     OpenMainForm()
-    Assert.Equal(Today.AddYears(-30), Form.birthDatePicker.Value.Date)
+    Assert.Equal(#3/5/1990#, Form.birthDatePicker.Value.Date)
     Assert.Equal(1, Form.lstSex.SelectedIndex)
   End Sub
 

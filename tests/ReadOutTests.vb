@@ -11,12 +11,14 @@ Public Class ReadOutTests
   End Sub
 
   ''' <summary>
-  ''' An age of about 40.5 falls between the shipped table's rows for 40 and 41.
+  ''' An age of about 40.5 falls between the shipped table's rows for 40 and 41. The table's
+  ''' decimal points hold in a culture that writes a decimal comma.
   ''' </summary>
   <Theory>
-  <InlineData("0", 0.00224, 0.002427, 37.9, 36.98)>
-  <InlineData("1", 0.001352, 0.001488, 41.88, 40.93)>
-  Public Sub ReadOutInterpolatesTheTableForTheSavedBirthDateAndSex(ByVal sex As String, ByVal q40 As Double, ByVal q41 As Double, ByVal e40 As Double, ByVal e41 As Double)
+  <InlineData("0", 0.00224, 0.002427, 37.9, 36.98, "en-US")>
+  <InlineData("1", 0.001352, 0.001488, 41.88, 40.93, "de-DE")>
+  Public Sub ReadOutInterpolatesTheTableForTheSavedBirthDateAndSex(ByVal sex As String, ByVal q40 As Double, ByVal q41 As Double, ByVal e40 As Double, ByVal e41 As Double, ByVal culture As String)
+    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
     Dim birthDate As Date = Today.AddDays(-Math.Round(40.5 * 365.2421898148148)).AddSeconds(1)
     SaveStartup(birthDate, sex)
     OpenMainForm()

@@ -13,6 +13,7 @@ Public MustInherit Class TimeLeftTest
   Protected Const App As String = "TimeLeft"
   Protected Const SecondsPerTropicalYear As Double = 365.2421898148148 * 24 * 3600
   Private ReadOnly savedSettings As String(,) = GetAllSettings(App, "Startup")
+  Private ReadOnly savedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
   Protected Form As frmTimeLeft
 
   ''' <summary>
@@ -116,6 +117,7 @@ Public MustInherit Class TimeLeftTest
 
   Public Sub Dispose() Implements IDisposable.Dispose
     If Form IsNot Nothing AndAlso Not Form.IsDisposed Then Form.Close()
+    Threading.Thread.CurrentThread.CurrentCulture = savedCulture
     Try
       DeleteSetting(App)
     Catch ex As ArgumentException ' There was nothing saved.
