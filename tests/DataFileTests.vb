@@ -31,9 +31,14 @@ Public Class DataFileTests
     Dim start As New ProcessStartInfo("mono", "TimeLeft.exe") With {.WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
     start.EnvironmentVariables("HOME") = folder
     Using child As Process = Process.Start(start)
-      Dim box As String = Text.Encoding.UTF8.GetString(RunTool("xdotool", "search --sync --onlyvisible --name ""^" & caption & "$""")).Split(ChrW(10))(0)
-      RunTool("xdotool", "windowfocus --sync " & box & " key ctrl+c")
-      Dim message As String = Text.Encoding.UTF8.GetString(ClipboardAs("UTF8_STRING"))
+      ' While the program starts, a window that goes away can make xdotool's search fail.
+      Dim message As String = ""
+      For attempt As Integer = 1 To 5
+        Dim box As String = Text.Encoding.UTF8.GetString(RunTool("xdotool", "search --sync --onlyvisible --name ""^" & caption & "$""")).Split(ChrW(10))(0)
+        RunTool("xdotool", "windowfocus --sync " & box & " key ctrl+c")
+        message = Text.Encoding.UTF8.GetString(ClipboardAs("UTF8_STRING"))
+        If message <> "" Then Exit For
+      Next
       RunTool("xdotool", "key Return")
       Dim ended As Boolean = child.WaitForExit(10000)
       If Not ended Then child.Kill()
