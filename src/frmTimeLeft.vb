@@ -219,7 +219,7 @@ Try
   End Function
 
   Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-    Dim slbd As Double, ay As Double, pd As Double, yl As Double, sup As Double, sl As Double
+    Dim slbd As Double, ay As Double, pd As Double, yl As Double, hoursLeft As Double, sl As Double
     Dim tdy As DateTime = Now()
     lblToday.Text = Format(tdy, " dd-MMM-yyyy") ' Generally it doesn't look like it's time that's
     ' steadily increasing.
@@ -240,8 +240,8 @@ Try
     lblSecondsLeft.Text = Format(sl, " #,#00")
     ' Converts to hours for AddHours. Example: 30 years left is about 946,707,756 seconds, or
     ' 262,974.4 hours.
-    sup = sl / (60 * 60) ' One hour per each following cell
-    lblDDay.Text = Format(tdy.AddHours(sup), " dd-MMM-yyyy  hh:mm:ss tt")
+    hoursLeft = sl / (60 * 60) ' One hour per each following cell
+    lblDDay.Text = Format(tdy.AddHours(hoursLeft), " dd-MMM-yyyy  hh:mm:ss tt")
   End Sub
 
   Private Sub getYearsLeft(ByVal AgeNowInYears As Double, ByRef pDeath As Double, ByRef lifeExpectResult As Double)
