@@ -231,10 +231,10 @@ Try
     ' the age. Resetting the picker also saves the default date through ValueChanged.
     If ay >= maxAgeAllowed Then _
         Timer1.Enabled = False : MsgBox("You have grown too old.  The birth date will" & LF & "be set to a default date.", MsgBoxStyle.Exclamation, Text & ": Error") : birthDatePicker.Value = Date.Parse(defaultBirthDate, Globalization.CultureInfo.InvariantCulture) : Timer1.Enabled = True : Return
-    lblAgeYears.Text = Format((ay), " #,#0.0")
+    lblAgeYears.Text = Format(ay, " #,#0.0")
     getYearsLeft(ay, pd, yl)
     ' The "%" format multiplies by 100, so 0.0123 shows as "1.23%".
-    lblPDeath.Text = Format(CDbl(pd), " #0.00% within one year")
+    lblPDeath.Text = Format(pd, " #0.00% within one year")
     lblYearsLeft.Text = Format(yl, " #,#0.0")
     sl = yl * SecondsPerTropicalYear
     lblSecondsLeft.Text = Format(sl, " #,#00")
@@ -302,8 +302,7 @@ Try
 
   Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
     Dim AboutBox1 As New TimeLeftAboutBox
-    Dim result As DialogResult
-    result = AboutBox1.ShowDialog() ' Necessary to open another form here. Won't show unconditionally.
+    AboutBox1.ShowDialog() ' Necessary to open another form here. Won't show unconditionally.
     AboutBox1.Dispose()
   End Sub
 
@@ -339,8 +338,7 @@ Try
     Try
       My.Computer.Clipboard.Clear()
     Catch ex As Exception
-      Dim errorNoticeCt As String = "Failed to clear the system Clipboard:" & vbLf & ex.Message
-      MsgBox(errorNoticeCt, MsgBoxStyle.Exclamation, Text & ": Error")
+      MsgBox("Failed to clear the system Clipboard:" & vbLf & ex.Message, MsgBoxStyle.Exclamation, Text & ": Error")
     End Try
     ' Pending window messages are processed before the form is drawn to the bitmap.
     My.Application.DoEvents()
@@ -351,8 +349,7 @@ Try
       Me.DrawToBitmap(PicBitmap, New Rectangle(0, 0, Me.Size.Width, Me.Size.Height))
       My.Computer.Clipboard.SetImage(PicBitmap)
     Catch e2 As Exception
-      Dim errorNoticeCi As String = "Failed to copy TimeLeft's image to the system Clipboard:" & vbLf & e2.Message
-      MsgBox(errorNoticeCi, MsgBoxStyle.Exclamation, Text & ": Error")
+      MsgBox("Failed to copy TimeLeft's image to the system Clipboard:" & vbLf & e2.Message, MsgBoxStyle.Exclamation, Text & ": Error")
     End Try
   End Sub
 
