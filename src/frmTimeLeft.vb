@@ -25,7 +25,7 @@ Public Class frmTimeLeft
   ''' <summary>
   ''' About 31,556,925.2 seconds.
   ''' </summary>
-  Private Const SecondsPerTropicalYear As Double = 365.2421898148148 * 24 * 3600 ' This is from the Wikipedia page
+  Private Const SecondsPerTropicalYear As Double = DaysPerTropicalYear * SecondsPerDay ' This is from the Wikipedia page
   ' http://en.wikipedia.org/wiki/Tropical_year This is the most accurate value
   ' possible.  It's accurate to 5 or 6 decimal points, according to the page.
 
