@@ -22,6 +22,8 @@ Public Class MenuTests
   <Fact>
   Public Sub PrintSendsTheFormsImageToTheDefaultPrinterAsAPdf()
     Dim pdfFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+    ' CUPS-PDF makes the folder only as it writes the first job, which may come after the first look.
+    Directory.CreateDirectory(pdfFolder)
     Dim before As Date = Now
     OpenMainForm()
     ' The print dialog is accepted with the default printer, the CUPS-PDF queue.
